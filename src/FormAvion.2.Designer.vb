@@ -1,0 +1,64 @@
+Partial Class FormAvion
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Boite_OuvrirProfil As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Tab_Principal As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_DefinitionAile As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Tableau As System.Windows.Forms.TabPage
+    Friend WithEvents Lbl_Entete_LigneEnCours As System.Windows.Forms.Label
+    Friend WithEvents Txt_CordeEmplantureElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_ReCordeMoyenneElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CordeMoyenneElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_SurfaceElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CxInduitElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_FinesseElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_AllongementElliptique_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_VitesseKmH As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Envergurem As System.Windows.Forms.TextBox
+    Friend WithEvents Btn_StopCalcul As System.Windows.Forms.Button
+    Friend WithEvents Btn_ChoixProfil As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Alpha0Profil As System.Windows.Forms.Label
+    Friend WithEvents Txt_Alpha0Elliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CxTotal As System.Windows.Forms.Label
+    Friend WithEvents Txt_CxTotalElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CxXFoil As System.Windows.Forms.Label
+    Friend WithEvents Txt_CxProfilElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CordeEmplantureElliptique As System.Windows.Forms.Label
+    Friend WithEvents Txt_CordeEmplantureElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Masse As System.Windows.Forms.Label
+    Friend WithEvents Txt_Masse As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CzProfilReEnCours As System.Windows.Forms.Label
+    Friend WithEvents Txt_CzProfilElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_ReEnCoursCordeMoyenne As System.Windows.Forms.Label
+    Friend WithEvents Txt_ReCordeMoyenneElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CordeMoyenneElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_SurfaceRappel As System.Windows.Forms.Label
+    Friend WithEvents Txt_SurfaceElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CxInduitElliptique As System.Windows.Forms.Label
+    Friend WithEvents Txt_CxInduitElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Vitesse As System.Windows.Forms.Label
+    Friend WithEvents Txt_VitesseEnPalier As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Finesse As System.Windows.Forms.Label
+    Friend WithEvents Txt_FinesseElliptique As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Allongement As System.Windows.Forms.Label
+    Friend WithEvents Txt_Allongement As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CzAile As System.Windows.Forms.Label
+    Friend WithEvents Txt_CzAile As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_ChargeAlaire As System.Windows.Forms.Label
+    Friend WithEvents Txt_ChargeAlaire As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Envergure As System.Windows.Forms.Label
+    Friend WithEvents Txt_Envergure As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NomProfil As System.Windows.Forms.Label
+    Friend WithEvents Txt_NomFichierAvion As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_AllongementTrapeze_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CordeSaumonTrapeze_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CordeMoyenneTrapeze_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CordeEmplantureTrapeze_Tableau As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_ATrapeze As System.Windows.Forms.Label
+    Friend WithEvents Txt_AllongementTrapeze As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CordeSaumon As System.Windows.Forms.Label
+    Friend WithEvents Txt_CordeSaumonTrapeze As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CordeMoyenne As System.Windows.Forms.Label
+
+End Class
