@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Ce que les tests partagent: répondre aux fenêtres modales que le programme ouvre, comme le
-''' ferait l'utilisateur, et retrouver les fichiers de test.
+''' Ce que les tests partagent: ouvrir un modèle, saisir comme l'utilisateur, répondre aux
+''' fenêtres modales que le programme ouvre, et retrouver les fichiers de test.
 ''' </summary>
 Friend Module Aide
 
@@ -24,14 +24,16 @@ Friend Module Aide
         AddHandler Minuterie.Tick,
             Sub()
                 For Each Fenetre As Form In Application.OpenForms
-                    If Not Fenetre.Visible OrElse Fenetre.DialogResult <> DialogResult.None Then Continue For
+                    If Not Fenetre.Visible Then Continue For
                     Select Case Fenetre.GetType.Name
                         Case "MessageBoxForm"
+                            If Fenetre.DialogResult <> DialogResult.None Then Continue For
                             Textes.Add(Champ(Fenetre, "msgbox_text"))
                             Fenetre.DialogResult = If(Reponses IsNot Nothing AndAlso Reponses.Length >= Textes.Count,
                                                       Reponses(Textes.Count - 1), DialogResult.OK)
                             Exit For
                         Case "DialogForm"
+                            ' Une boîte de fichier sert plusieurs fois: seule sa visibilité compte.
                             Dim Boite As Object = Champ(Fenetre, "owner")
                             Champ(Boite, "fileNameComboBox").Text = Fichier
                             Champ(Boite, "openSaveButton").PerformClick()
@@ -48,7 +50,7 @@ Friend Module Aide
         Return Textes
     End Function
 
-    Private Function Champ(ByVal Objet As Object, ByVal Nom As String) As Object
+    Friend Function Champ(ByVal Objet As Object, ByVal Nom As String) As Object
         Dim Type As Type = Objet.GetType
         Do Until Type.GetField(Nom, BindingFlags.Instance Or BindingFlags.NonPublic) IsNot Nothing
             Type = Type.BaseType
@@ -57,22 +59,54 @@ Friend Module Aide
     End Function
 
     ''' <summary>
-    ''' La fenêtre principale (l'instance par défaut, celle que FormAvion utilise) montrée, avec un
-    ''' nouveau modèle créé par son menu.
+    ''' Lève un évènement protégé d'un contrôle (OnKeyUp, OnScroll...), comme le clavier ou la
+    ''' souris le ferait.
+    ''' </summary>
+    Friend Sub Declenche(ByVal Controle As Control, ByVal Methode As String, ByVal Arguments As EventArgs)
+        Controle.GetType.GetMethod(Methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Controle, {Arguments})
+    End Sub
+
+    ''' <summary>
+    ''' La fenêtre principale (l'instance par défaut, celle que FormAvion utilise) montrée sans
+    ''' modèle ouvert, puis un nouveau modèle créé par son menu.
     ''' </summary>
     Friend Function NouveauModele() As FormAvion
         Dim Principale As FormMain = Privifen.My.MyProject.Forms.FormMain
         Principale.Show()
+        For Each Ouvert As FormAvion In Principale.MdiChildren
+            Ferme(Ouvert)
+        Next
         Principale.NewToolStripMenuItem.PerformClick()
         Application.DoEvents()
         Return Principale.ActiveMdiChild
     End Function
 
     ''' <summary>
-    ''' Charge un profil par le bouton "Choisir un profil" et sa boîte de fichier.
+    ''' Un nouveau modèle avec le profil NACA 2412 chargé.
+    ''' </summary>
+    Friend Function ModeleAvecProfil() As FormAvion
+        Dim Avion As FormAvion = NouveauModele()
+        ChargeProfil(Avion)
+        Return Avion
+    End Function
+
+    ''' <summary>
+    ''' Charge un profil par le bouton "Choisir un profil" et sa boîte de fichier. Rend les
+    ''' messages montrés.
     ''' </summary>
     Friend Function ChargeProfil(ByVal Avion As FormAvion, Optional ByVal Fichier As String = Nothing) As List(Of String)
         Return Repond(Sub() Avion.Btn_ChoixProfil.PerformClick(), If(Fichier, Donnee("naca2412.dat")))
+    End Function
+
+    ''' <summary>
+    ''' Tape Texte dans Boite puis en sort, comme par la touche Tab: son Validating tourne. Rend le
+    ''' message que l'ErrorProvider montre alors.
+    ''' </summary>
+    Friend Function Saisit(ByVal Avion As FormAvion, ByVal Boite As Control, ByVal Texte As String) As String
+        Boite.Focus()
+        Boite.Text = Texte
+        If Boite Is Avion.Txt_NomModele Then Avion.Txt_Envergure.Focus() Else Avion.Txt_NomModele.Focus()
+        Return Avion.ErrorProvider1.GetError(Boite)
     End Function
 
     ''' <summary>
@@ -81,5 +115,9 @@ Friend Module Aide
     Friend Sub Ferme(ByVal Avion As FormAvion)
         Repond(Sub() Avion.Close(), Reponses:={DialogResult.No})
     End Sub
+
+    Friend Function Nombre(ByVal Boite As Control) As Double
+        Return CDbl(Boite.Text)
+    End Function
 
 End Module
