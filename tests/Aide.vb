@@ -20,20 +20,21 @@ Friend Module Aide
     Friend Function Repond(ByVal Action As Action, Optional ByVal Fichier As String = Nothing,
                            Optional ByVal Reponses As DialogResult() = Nothing) As List(Of String)
         Dim Textes As New List(Of String)
+        Dim Repondues As New HashSet(Of Form)
         Dim Minuterie As New Timer With {.Interval = 50}
         AddHandler Minuterie.Tick,
             Sub()
                 For Each Fenetre As Form In Application.OpenForms
-                    If Not Fenetre.Visible Then Continue For
+                    If Not Fenetre.Visible OrElse Repondues.Contains(Fenetre) Then Continue For
                     Select Case Fenetre.GetType.Name
                         Case "MessageBoxForm"
-                            If Fenetre.DialogResult <> DialogResult.None Then Continue For
+                            Repondues.Add(Fenetre)
                             Textes.Add(Champ(Fenetre, "msgbox_text"))
                             Fenetre.DialogResult = If(Reponses IsNot Nothing AndAlso Reponses.Length >= Textes.Count,
                                                       Reponses(Textes.Count - 1), DialogResult.OK)
                             Exit For
                         Case "DialogForm"
-                            ' Une boîte de fichier sert plusieurs fois: seule sa visibilité compte.
+                            Repondues.Add(Fenetre)
                             Dim Boite As Object = Champ(Fenetre, "owner")
                             Champ(Boite, "fileNameComboBox").Text = Fichier
                             Champ(Boite, "openSaveButton").PerformClick()

@@ -19,7 +19,6 @@ Public Class TestsDemarrage
             Dim Principale As New FormMain
             Dim Messages = Repond(Sub() Principale.Show())
             Application.DoEvents()
-            Assert.True(Messages.Count = 1, String.Join(" | ", Messages))
             Assert.StartsWith("xfoil n'a pas été trouvé", Messages.Single)
             Assert.True(Principale.IsDisposed OrElse Not Principale.Visible)
         Finally
