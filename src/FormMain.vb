@@ -203,11 +203,12 @@ Public Class FormMain
         ' Que fait cette procédure?
         ' Elle ouvre l'avion passe en parametre du programme
         If My.Application.FichiersAouvrir.Length <> 0 Then
-            ' "Ouvrir avec"
-            Call OuvrirAvion(My.Application.FichiersAouvrir)
-            ' Clearing the path makes the file open only once, however many times the window is
-            ' activated later.
+            Dim Fichier As String = My.Application.FichiersAouvrir
+            ' Clearing the path before opening makes the file open only once, however many times the
+            ' window is activated later, even while the model is being opened.
             My.Application.FichiersAouvrir = ""
+            ' "Ouvrir avec"
+            Call OuvrirAvion(Fichier)
         End If
     End Sub
     Private Sub FormMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -224,11 +225,13 @@ Public Class FormMain
         End If
         ' Plaçons le numéro de version dans la tete du formulaire principal
         Me.Text = "My Sweet Plane - Version " & My.Application.Info.Version.ToString
-        ' Load also opens the file passed to the program but does not clear it, so Activated sees
-        ' the same path afterwards.
+        ' Load also opens the file passed to the program, and clears it first, so an Activated
+        ' raised while the model opens does not open it a second time.
         If My.Application.FichiersAouvrir.Length <> 0 Then
+            Dim Fichier As String = My.Application.FichiersAouvrir
+            My.Application.FichiersAouvrir = ""
             ' "Ouvrir avec"
-            Call OuvrirAvion(My.Application.FichiersAouvrir)
+            Call OuvrirAvion(Fichier)
         End If
     End Sub
    

@@ -68,8 +68,8 @@ Public Class TestsModele
         Assert.Empty(Repond(Sub() Fenetre.Show()))
         Application.DoEvents()
         Assert.Equal(Fichier, DirectCast(Fenetre.MdiChildren.Single, FormAvion).Txt_NomFichierAvion.Text)
+        Assert.Equal("", Privifen.My.MyProject.Application.FichiersAouvrir)
         Ferme(Fenetre.MdiChildren.Single)
-        Privifen.My.MyProject.Application.FichiersAouvrir = ""
         IO.File.Delete(Fichier)
     End Sub
 
