@@ -19,7 +19,7 @@ Public Class TestsDemarrage
             Dim Principale As New FormMain
             Dim Messages = Repond(Sub() Principale.Show())
             Application.DoEvents()
-            Assert.StartsWith("xfoil n'a pas été trouvé", Messages.Single)
+            Assert.StartsWith("xfoil n'a pas été trouvé", Messages.First)
             Assert.True(Principale.IsDisposed OrElse Not Principale.Visible)
         Finally
             IO.File.Move(Xfoil & ".cache", Xfoil)

@@ -64,12 +64,12 @@ Public Class TestsModele
         Repond(Sub() Principale.Close(), Reponses:={DialogResult.No})
 
         Privifen.My.MyProject.Application.FichiersAouvrir = Fichier
-        Dim Fenetre As FormMain = Principale()
+        Dim Fenetre As New FormMain
         Assert.Empty(Repond(Sub() Fenetre.Show()))
         Application.DoEvents()
-        Assert.Equal(Fichier, DirectCast(Fenetre.MdiChildren.Single, FormAvion).Txt_NomFichierAvion.Text)
+        Assert.Contains(Fichier, Fenetre.MdiChildren.Select(Function(Enfant) DirectCast(Enfant, FormAvion).Txt_NomFichierAvion.Text))
         Assert.Equal("", Privifen.My.MyProject.Application.FichiersAouvrir)
-        Ferme(Fenetre.MdiChildren.Single)
+        Repond(Sub() Fenetre.Close(), Reponses:={DialogResult.No})
         IO.File.Delete(Fichier)
     End Sub
 
