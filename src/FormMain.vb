@@ -106,8 +106,8 @@ Public Class FormMain
             ' On va créer cet instance de fenêtre, lui affecter le nom de fenêtre passé en paramètre puis la charger puis l'afficher
             FormAvion = New Privifen.FormAvion()
             FormAvion.MdiParent = Me
-            ' When OuvreAvion returns False the window is never shown and the close buttons keep
-            ' their state.
+            ' When OuvreAvion returns False the window is disposed without being shown, so it leaves
+            ' MdiChildren, and the close buttons keep their state.
             If FormAvion.OuvreAvion(NomFichierAvion) Then
                 ' Affichons le formulaire
                 FormAvion.Show()
@@ -116,6 +116,7 @@ Public Class FormMain
                 ' Sélectionnons le nom de l'avion
                 FormAvion.Txt_NomModele.Select()
             Else
+                FormAvion.Dispose()
                 FormAvion = Nothing
             End If
         Else
@@ -158,6 +159,7 @@ Public Class FormMain
             ' Sélectionnons le nom de l'avion
             FormAvion.Txt_NomModele.Select()
         Else
+            FormAvion.Dispose()
             FormAvion = Nothing
         End If
         ' On remet le curseur normal 

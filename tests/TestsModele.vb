@@ -89,6 +89,19 @@ Public Class TestsModele
     End Sub
 
     <Fact>
+    Public Sub UnFichierIllisibleNeLaissePasDeFenetreCachee()
+        Dim Fichier As String = IO.Path.Combine(IO.Path.GetTempPath, "illisible_" & Guid.NewGuid.ToString("N") & ".cxp")
+        IO.File.WriteAllText(Fichier, "pas du xml")
+        Ferme(NouveauModele())
+        Dim Messages = Repond(Sub() Principale.OuvrirToolStripMenuItem.PerformClick(), Fichier)
+        Assert.StartsWith("Erreur d'ouverture du modèle", Messages.Single)
+        Assert.Empty(Principale.MdiChildren)
+        Assert.Empty(Repond(Sub() Principale.QuitterToolStripMenuItem.PerformClick()))
+        Assert.True(Principale.IsDisposed OrElse Not Principale.Visible)
+        IO.File.Delete(Fichier)
+    End Sub
+
+    <Fact>
     Public Sub QuitterFermeLaFenetrePrincipale()
         NouveauModele()
         Repond(Sub() Principale.QuitterToolStripMenuItem.PerformClick(), Reponses:={DialogResult.No})
