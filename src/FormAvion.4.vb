@@ -325,10 +325,12 @@ Partial Public Class FormAvion
 
     Private Sub XFoil_DessineRepartitionCzElliptique() Handles XFoil.DessineRepartitionCzElliptique
         PictureBox_RepartitionCz.Invalidate()
+        PictureBox_RepartitionPortance.Invalidate()
     End Sub
 
     Private Sub XFoil_DessineRepartitionCzTrapeze() Handles XFoil.DessineRepartitionCzTrapeze
         PictureBox_RepartitionCz.Invalidate()
+        PictureBox_RepartitionPortance.Invalidate()
     End Sub
 
     Private Sub XFoilModifie() Handles XFoil.XFoilEstModifie

@@ -31,6 +31,7 @@ Public Class TestsCalculs
         Assert.Equal(Format(Meilleur, "0.0"), Avion.Txt_Allongement.Text)
         Assert.Equal(Avion.AileTrapeze.FinesseOpt, Avion.AileTrapeze.Finesse, 3)
         Assert.NotEqual("-", Avion.Txt_FinesseElliptique.Text)
+        Assert.Equal(Format(Avion.AileTrapeze.TauxChute, "0.000"), Avion.Txt_TauxChuteOptEnCours.Text)
         Ferme(Avion)
     End Sub
 
@@ -102,9 +103,18 @@ Public Class TestsCalculs
         Assert.Equal(99.5F, Avion.AileElliptique.PointsRepartitionCz.Last.X)
         Assert.Equal(100.0F, Avion.AileTrapeze.PointsRepartitionCz.Last.X)
         Assert.NotEqual("-", Avion.Txt_AlphaTrapeze.Text)
-        Using Image As New Bitmap(Avion.PictureBox_RepartitionCz.Width, Avion.PictureBox_RepartitionCz.Height)
-            Avion.PictureBox_RepartitionCz.DrawToBitmap(Image, New Rectangle(Point.Empty, Image.Size))
-        End Using
+        ' La portance d'une station: Cz local × corde locale / corde moyenne, à l'emplanture d'abord.
+        For Each Aile As Object In {Avion.AileElliptique, Avion.AileTrapeze}
+            Assert.Equal(CInt(Aile.PointsRepartitionCz.Length), CInt(Aile.PointsRepartitionPortance.Length))
+            Assert.Equal(0.0F, CSng(Aile.PointsRepartitionPortance(0).X))
+            Assert.Equal(CDbl(Aile.PointsRepartitionCz(0).Y * Aile.CordeEmplanture / Aile.CordeMoyenne),
+                         CDbl(Aile.PointsRepartitionPortance(0).Y), 4)
+        Next
+        For Each Boite In {Avion.PictureBox_RepartitionCz, Avion.PictureBox_RepartitionPortance}
+            Using Image As New Bitmap(Boite.Width, Boite.Height)
+                Boite.DrawToBitmap(Image, New Rectangle(Point.Empty, Image.Size))
+            End Using
+        Next
         Ferme(Avion)
     End Sub
 

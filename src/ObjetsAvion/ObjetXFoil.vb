@@ -1265,6 +1265,9 @@ Namespace ObjetsAvion
                             ReDim Preserve TableauPointPortance(NbreDePoint)
                             TableauPointPortance(NbreDePoint).X = EnvergureAnalysee
                             TableauPointPortance(NbreDePoint).Y = ClPointEnCours
+                            ' The lift of the station: local Cz times local chord over the mean chord.
+                            ReDim Preserve _AileElliptique.PointsRepartitionPortance(NbreDePoint)
+                            _AileElliptique.PointsRepartitionPortance(NbreDePoint) = New PointF(EnvergureAnalysee, ClPointEnCours * AlphaEnCours / _AileElliptique.CordeMoyenne)
                             NbreDePoint += 1
                             RaiseEvent DessineRepartitionCzElliptique()
                             Application.DoEvents()
@@ -1348,6 +1351,9 @@ Namespace ObjetsAvion
                             ReDim Preserve TableauPointPortance(NbreDePoint)
                             TableauPointPortance(NbreDePoint).X = EnvergureAnalysee
                             TableauPointPortance(NbreDePoint).Y = ClPointEnCours
+                            ' The lift of the station: local Cz times local chord over the mean chord.
+                            ReDim Preserve _AileTrapeze.PointsRepartitionPortance(NbreDePoint)
+                            _AileTrapeze.PointsRepartitionPortance(NbreDePoint) = New PointF(EnvergureAnalysee, ClPointEnCours * AlphaEnCours / _AileTrapeze.CordeMoyenne)
                             NbreDePoint += 1
                             RaiseEvent DessineRepartitionCzTrapeze()
                             Application.DoEvents()
@@ -1472,6 +1478,7 @@ Namespace ObjetsAvion
             If FinesseRecueTrapeze >= _AileTrapeze.FinesseOpt Then
                 _AileTrapeze.FinesseOpt = FinesseRecueTrapeze
                 _AileTrapeze.AllongementOpt = FinesseEnCours
+                _AileTrapeze.TauxChuteOpt = _AileTrapeze.TauxChute
                 Compteur = 0
             End If
 
@@ -1550,6 +1557,7 @@ Namespace ObjetsAvion
             If FinesseEnCours >= _AileTrapeze.FinesseOpt Then
                 _AileTrapeze.FinesseOpt = FinesseEnCours
                 _AileTrapeze.CzAileOpt = CzAileRecherche
+                _AileTrapeze.TauxChuteOpt = _AileTrapeze.TauxChute
                 Compteur = 0
             End If
 
@@ -1612,6 +1620,7 @@ Namespace ObjetsAvion
         Application.DoEvents()
 
         _AileElliptique.PointsRepartitionCz = Nothing
+        _AileElliptique.PointsRepartitionPortance = Nothing
         RaiseEvent DessineRepartitionCzElliptique()
         Application.DoEvents()
 
@@ -1634,6 +1643,7 @@ Namespace ObjetsAvion
         Application.DoEvents()
 
         _AileTrapeze.PointsRepartitionCz = Nothing
+        _AileTrapeze.PointsRepartitionPortance = Nothing
 
         RaiseEvent DessineRepartitionCzTrapeze()
         Application.DoEvents()
