@@ -104,6 +104,8 @@ Public Class TestsSaisies
         Assert.Single(Messages)
         Assert.Equal("", Erreur)
         Assert.Equal("260", Avion.XFoil.Panels)
+        ' Mono validates the focused box again on Close: back under 250 points, no question stops it.
+        Saisit(Avion, Avion.Txt_Panels, "200")
         Ferme(Avion)
     End Sub
 
