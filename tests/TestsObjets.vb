@@ -88,6 +88,8 @@ Public Class TestsObjets
         Assert.Equal(301, Points())
         Assert.Equal("NACA 2412", Avion.Txt_NomProfil.Text)
         Assert.InRange(Nombre(Avion.Txt_Epaisseur), 11.9, 12.1)
+        ' Mono validates the points box again on Close: back under 250, no question stops it.
+        Saisit(Avion, Avion.Txt_Panels, "200")
         Ferme(Avion)
     End Sub
 
