@@ -355,6 +355,7 @@ Public Class AncienUnGraphique
     Else
       m_g.DrawCurve(PenAxes, MetTableauPointsEchelle(TableauDePointsEchelle))
     End If
+    PenAxes.Dispose()
 
   End Sub
 
@@ -416,6 +417,7 @@ Public Class AncienUnGraphique
 
 
     End If
+    PenPointAopt.Dispose()
 
   End Sub
 
@@ -453,7 +455,7 @@ Public Class AncienUnGraphique
     Dim TailleNomAxe As Drawing.SizeF = Me.m_g.MeasureString(Me.m_NomAxes(0), FontAxes)
 
     ' Unflipped, −height puts the X name just above the axis, flush with its right end.
-    m_g.DrawString(Me.m_NomAxes(0), FontAxes, Brushes.White, Me.m_TaillesAxesMaxPixel.X - TailleNomAxe.Width, -TailleNomAxe.Height)
+    m_g.DrawString(Me.m_NomAxes(0), FontAxes, Brushes.White, Me.m_TaillesAxesMaxPixel.X - Math.Abs(Me.m_ValeursMinPixel.X) - TailleNomAxe.Width, -TailleNomAxe.Height)
 
     TailleNomAxe = Me.m_g.MeasureString(Me.m_NomAxes(1), FontAxes)
 
@@ -495,15 +497,16 @@ Public Class AncienUnGraphique
 
     Dim EnReelLignesDuQuadrillage As String
     ' Axe des ordonnées : Autant de marquage de quadrillage que de Fréquence de Marquages.Y 
-    For i = Me.m_ValeursMinPixel.Y To Me.m_TaillesAxesMaxPixel.Y _
+    ' Like the axes, the grid stops at the axis length less |min pixel|.
+    For i = Me.m_ValeursMinPixel.Y To Me.m_TaillesAxesMaxPixel.Y - Math.Abs(Me.m_ValeursMinPixel.Y) _
                                        Step Me.m_FrequencesMarquagesPixel.Y
-      m_g.DrawLine(PenAxes, m_ValeursMinPixel.X, i, Me.m_TaillesAxesMaxPixel.X, i)
+      m_g.DrawLine(PenAxes, m_ValeursMinPixel.X, i, Me.m_TaillesAxesMaxPixel.X - Math.Abs(Me.m_ValeursMinPixel.X), i)
     Next
 
     ' Axe des abscisses  : Autant de marquage de quadrillage que de Fréquence de Marquages.X 
-    For i = Me.m_ValeursMinPixel.X To Me.m_TaillesAxesMaxPixel.X _
+    For i = Me.m_ValeursMinPixel.X To Me.m_TaillesAxesMaxPixel.X - Math.Abs(Me.m_ValeursMinPixel.X) _
                                         Step Me.m_FrequencesMarquagesPixel.X
-      m_g.DrawLine(PenAxes, i, Me.m_ValeursMinPixel.Y, i, Me.m_TaillesAxesMaxPixel.Y)
+      m_g.DrawLine(PenAxes, i, Me.m_ValeursMinPixel.Y, i, Me.m_TaillesAxesMaxPixel.Y - Math.Abs(Me.m_ValeursMinPixel.Y))
     Next
 
     ' Labels are drawn unflipped, so a value at i is placed at −i.
@@ -585,6 +588,7 @@ Public Class AncienUnGraphique
                     Me.m_PointAcourantPixel.X + 8, Me.m_PointAcourantPixel.Y + 2, _
                     Me.m_PointAcourantPixel.X + 8, Me.m_PointAcourantPixel.Y + 8)
     End If
+    PenPointsEnCours.Dispose()
 
   End Sub
 

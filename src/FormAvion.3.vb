@@ -98,7 +98,7 @@ Partial Public Class FormAvion
             If Me.Txt_ChargeAlaire.Text = "" Then Throw New Exception
             If CDbl(Me.Txt_ChargeAlaire.Text) = 0.0 Then Throw New Exception
             '19/03/2018 Trop de case-rendu à vider avec la réinitialisation des coefficients aérodynamiques
-            If AileElliptique.ChargeAlaire <> CDbl(Me.Txt_ChargeAlaire.Text) Then
+            If AileElliptique.ChargeAlaire <> CSng(Me.Txt_ChargeAlaire.Text) Then
                 ' Reached only when the load really changes, so tabbing through the field keeps
                 ' existing results. The value is stored as Single in both wings.
                 AileElliptique.ChargeAlaire = CSng(Me.Txt_ChargeAlaire.Text)
@@ -596,7 +596,7 @@ Partial Public Class FormAvion
         While indextempo < largueurtempo
 
             ' Grows the array by one on each pass and keeps the points already parsed.
-            ReDim Preserve TableauGeometrie(indextempo)
+            ReDim Preserve TableauGeometrie(indextempo - 1)
 
             stringtempo = LTrim(tableauchaine(indextempo))
             stringtempo = RTrim(stringtempo)
@@ -612,13 +612,13 @@ Partial Public Class FormAvion
             valeurtempo = LTrim(valeurtempo)
             valeurtempo = RTrim(valeurtempo)
             ' A NaN coordinate is stored as 0 rather than refused.
-            If UCase(valeurtempo) <> "NAN" Then TableauGeometrie(indextempo).X = Single.Parse(valeurtempo) Else TableauGeometrie(indextempo).X = 0
+            If UCase(valeurtempo) <> "NAN" Then TableauGeometrie(indextempo - 1).X = Single.Parse(valeurtempo) Else TableauGeometrie(indextempo - 1).X = 0
 
             valeurtempo = Strings.Right(stringtempo, Len(stringtempo) - separateurtempo)
             valeurtempo = Replace(valeurtempo, ".", SeparateurDecimal)
             valeurtempo = LTrim(valeurtempo)
             valeurtempo = RTrim(valeurtempo)
-            If UCase(valeurtempo) <> "NAN" Then TableauGeometrie(indextempo).Y = Single.Parse(valeurtempo) Else TableauGeometrie(indextempo).Y = 0
+            If UCase(valeurtempo) <> "NAN" Then TableauGeometrie(indextempo - 1).Y = Single.Parse(valeurtempo) Else TableauGeometrie(indextempo - 1).Y = 0
 
             indextempo += 1
 

@@ -221,9 +221,10 @@ Public Class FormMain
                             FichierXfoil & "." & vbCrLf & _
                             "Je ne peux pas fonctionner sans lui." & vbCrLf & _
                             "Je vais donc me fermer", "Attention", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ' Close does not leave this procedure, so the lines below still run on the form that
-            ' is closing.
+            ' Close does not leave this procedure: it is left here, so no model opens on the form
+            ' that is closing.
             Me.Close()
+            Exit Sub
         End If
         ' Plaçons le numéro de version dans la tete du formulaire principal
         Me.Text = "My Sweet Plane - Version " & My.Application.Info.Version.ToString

@@ -153,6 +153,9 @@ Public Class TestsCalculs
         Repond(Sub() Avion.Btn_LanceCalculsParamComplets.PerformClick())
         Minuterie.Dispose()
         Assert.True(Tue.HasExited)
+        ' Arrêter un xfoil qui a déjà fini de lui-même, avant que son Id ne soit effacé, ne fait rien.
+        Avion.XFoil.GetType.GetField("IdProcessXfoil", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Avion.XFoil, Tue.Id)
+        Avion.XFoil.tueXfoil()
         Assert.NotInRange(Avion.AileElliptique.CzMax, 1.1F, 1.45F)
         Assert.InRange(Nombre(Avion.Txt_CzMaxTrapeze), 1.1, 1.45)
         Ferme(Avion)

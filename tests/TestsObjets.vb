@@ -18,13 +18,17 @@ Public Class TestsObjets
         Air.Humidite = 1
         Air.Altitude = 2000
         Assert.InRange(Air.DensiteAir, 0.9, 1.0)
+        ' La vapeur se rapporte à la pression à l'altitude: 30 °C, 90 %, 2000 m.
+        Air.Humidite = 90
+        Assert.Equal(0.988, Air.DensiteAir)
         Air.Pression = 900
         Assert.True(Air.DensiteAir < 0.9)
     End Sub
 
     <Fact>
     Public Sub LAileElliptiqueEnchaineSesCalculs()
-        Dim Aile As New UneAileElliptique With {.Environnement = New UnEnvironnement}
+        Dim Air As New UnEnvironnement
+        Dim Aile As New UneAileElliptique With {.Environnement = Air}
         Assert.Equal(19.35, Aile.Surface, 2)
         Assert.Equal(580.6, Aile.Masse, 1)
         Assert.Equal(161.7, Aile.CordeEmplanture, 1)
@@ -36,13 +40,18 @@ Public Class TestsObjets
         Aile.Envergure = 3000
         Assert.Equal(75.0, Aile.Surface, 2)
         Assert.Equal(2250.0, Aile.Masse, 1)
+        ' Qui écoute le changement des coefficients voit le Re d'emplanture déjà refait.
+        AddHandler Aile.CoefsAileElliptiqueSontModifies,
+            Sub() Assert.Equal(Math.Round(Aile.CoefRe / 1000 * Aile.VitesseEnPalier * Aile.CordeEmplanture), Aile.ReEnCoursCordeEmplanture)
         Aile.ChargeAlaire = 60
         Assert.Equal(15.09, Aile.VitesseEnPalier, 2)
+        Air.Temperature = 30
     End Sub
 
     <Fact>
     Public Sub LAileTrapezeEnchaineSesCalculs()
-        Dim Aile As New UneAileTrapeze With {.Environnement = New UnEnvironnement}
+        Dim Air As New UnEnvironnement
+        Dim Aile As New UneAileTrapeze With {.Environnement = Air}
         Assert.Equal(19.35, Aile.Surface, 2)
         Assert.Equal(72.57, Aile.CordeSaumon, 2)
         Assert.Equal(181.43, Aile.CordeEmplanture, 2)
@@ -55,12 +64,17 @@ Public Class TestsObjets
         Aile.Allongement = 6
         Assert.Equal(38.71, Aile.Surface, 2)
         Assert.Equal(254.0, Aile.CordeMoyenne, 1)
+        AddHandler Aile.CoefsAileTrapezeSontModifies,
+            Sub() Assert.Equal(Math.Round(Aile.CoefRe / 1000 * Aile.VitesseEnPalier * Aile.CordeSaumon), Aile.ReEnCoursCordeSaumon)
+        Aile.ChargeAlaire = 60
+        Air.Temperature = 30
     End Sub
 
     <Fact>
     Public Sub Le99EstPorteJusquAuCxConnu()
-        Dim Elliptique As New UneAileElliptique With {.Environnement = New UnEnvironnement}
-        Dim Trapeze As New UneAileTrapeze With {.Environnement = New UnEnvironnement}
+        Dim Air As New UnEnvironnement
+        Dim Elliptique As New UneAileElliptique With {.Environnement = Air}
+        Dim Trapeze As New UneAileTrapeze With {.Environnement = Air}
         For Each Aile As Object In {Elliptique, Trapeze}
             Dim Marqueurs As Single() = {Aile.CxTotal, Aile.Finesse, Aile.VitesseHorizontale, Aile.TauxChute, Aile.CentrePoussee}
             Assert.All(Marqueurs, Sub(Valeur) Assert.Equal(99.0F, Valeur))
@@ -73,6 +87,15 @@ Public Class TestsObjets
             Assert.InRange(Horizontale, Palier * 0.99F, Palier)
             Assert.Equal(Horizontale / Finesse, CSng(Aile.TauxChute), 5)
             Assert.Equal(0.25 + 0.05 / CSng(Aile.CzProfil), CSng(Aile.CentrePoussee), 4)
+            ' La vitesse horizontale et la chute suivent la charge alaire et l'air.
+            For Each Changement As Action In {Sub() Aile.ChargeAlaire += 10, Sub() Air.Temperature += 10}
+                Palier = Aile.VitesseEnPalier
+                Changement()
+                Horizontale = Aile.VitesseHorizontale
+                Assert.NotEqual(Palier, CSng(Aile.VitesseEnPalier))
+                Assert.InRange(Horizontale, CSng(Aile.VitesseEnPalier) * 0.99F, CSng(Aile.VitesseEnPalier))
+                Assert.Equal(Horizontale / Finesse, CSng(Aile.TauxChute), 5)
+            Next
             Aile.Cx = 99
             Marqueurs = {Aile.CxTotal, Aile.Finesse, Aile.VitesseHorizontale, Aile.TauxChute}
             Assert.All(Marqueurs, Sub(Valeur) Assert.Equal(99.0F, Valeur))
@@ -99,7 +122,7 @@ Public Class TestsObjets
         Dim Changements As New List(Of Action) From {
             Sub() Saisit(Avion, Avion.Txt_CzAile, "0.5"),
             Sub() Saisit(Avion, Avion.Txt_Envergure, "1800"),
-            Sub() Saisit(Avion, Avion.Txt_ChargeAlaire, "35"),
+            Sub() Saisit(Avion, Avion.Txt_ChargeAlaire, "35.3"),
             Sub() Saisit(Avion, Avion.Txt_Allongement, "10"),
             Sub() Saisit(Avion, Avion.Txt_Panels, "150"),
             Sub() Saisit(Avion, Avion.Txt_NCrit, "7"),
@@ -114,6 +137,9 @@ Public Class TestsObjets
             Assert.Equal("-", Avion.Txt_FinesseTrapeze.Text)
         Next
         Avion.Btn_LanceCalculsDefGeomAile.PerformClick()
+        ' Une charge inchangée, même sans valeur exacte en Single, garde les résultats.
+        Saisit(Avion, Avion.Txt_ChargeAlaire, "35.3")
+        Assert.NotEqual(99.0F, Avion.AileTrapeze.Cx)
         Saisit(Avion, Avion.Txt_Effilement, "0.6")
         Assert.Equal(99.0F, Avion.AileTrapeze.Cx)
         Assert.NotEqual(99.0F, Avion.AileElliptique.Cx)

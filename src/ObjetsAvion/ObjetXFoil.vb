@@ -287,7 +287,8 @@ Namespace ObjetsAvion
     ''' Runs xfoil.exe once: the whole script goes to stdin in one write, stdout is captured until
     ''' end of stream, and the text is saved to ResultatXfoil for the parsers. DoEvents keeps the
     ''' form responsive during the run, so a stop request or tueXfoil can arrive while it is
-    ''' waiting. It returns False when xfoil.exe is missing or an exception is raised.
+    ''' waiting. It returns False when xfoil.exe is missing, when it has to be killed after the
+    ''' wait, or when an exception is raised.
     ''' </summary>
     Private Function LanceXFoil(ByVal Commandes As String, ByVal Message As String) As Boolean
 
@@ -361,6 +362,7 @@ Namespace ObjetsAvion
 
             If Not (ProcessXfoil.HasExited) Then
                 ProcessXfoil.Kill()
+                RetourFonction = False
             Else
                 RetourFonction = True
             End If
@@ -389,8 +391,13 @@ Namespace ObjetsAvion
     Public Sub tueXfoil()
         Dim Tempo As New Process
         If Not (IdProcessXfoil = 0) Then
-            Tempo = Process.GetProcessById(IdProcessXfoil)
-            Tempo.Kill()
+            ' xfoil may have ended on its own before its Id is reset: then there is nothing to kill.
+            Try
+                Tempo = Process.GetProcessById(IdProcessXfoil)
+                Tempo.Kill()
+            Catch ex As ArgumentException
+            Catch ex As InvalidOperationException
+            End Try
         End If
     End Sub
     Public Sub EffaceFichiersTempo()
@@ -464,11 +471,12 @@ Namespace ObjetsAvion
                 LigneTexte = MonFichierReponse.ReadLine
                 LigneTexte = Trim(LigneTexte)
                 If Not LigneTexte = "" Then
-                    LigneTexte = Replace(LigneTexte, ".", SeparateurDecimal)
+                    ' The name is taken before the dots become decimal separators.
                     If LigneTexte.Contains("Labeled airfoil file") Then
                         LigneTexte = LTrim(LigneTexte.Remove(0, 30))
                         NomProfil = LigneTexte
                     End If
+                    LigneTexte = Replace(LigneTexte, ".", SeparateurDecimal)
                     If LigneTexte.Contains("Max thickness") Then
                         ' Removes the 13-character label and then one more character, leaving
                         ' "value at x = position". Position+6 removes "at x =", which is 6
@@ -700,9 +708,11 @@ Namespace ObjetsAvion
                     Temp = CSng(NumerosColonnes(1))
                     If Temp > Cz Then Cz = Temp
                 Catch exinvalid As InvalidCastException
+                    MonFichierPolaire.Close()
                     Return 99
 
                 Catch ex As Exception
+                    MonFichierPolaire.Close()
                     Return 99
 
                 End Try
@@ -1083,8 +1093,11 @@ Namespace ObjetsAvion
         Application.DoEvents()
         If CalculPolaireElliptique(_AileElliptique.ReEnCoursCordeMoyenne, "ReMoy", _AileElliptique.PointsPolaireReMoy) Then
             If _AileElliptique.ReEnCoursCordeMoyenne = _AileElliptique.ReEnCoursCordeEmplanture Then
-                ReDim _AileElliptique.PointsPolaireReEmp(_AileElliptique.PointsPolaireReMoy.Length - 1)
-                _AileElliptique.PointsPolaireReMoy.CopyTo(_AileElliptique.PointsPolaireReEmp, 0)
+                ' With no point in the mean polar there is nothing to copy.
+                If Not IsNothing(_AileElliptique.PointsPolaireReMoy) Then
+                    ReDim _AileElliptique.PointsPolaireReEmp(_AileElliptique.PointsPolaireReMoy.Length - 1)
+                    _AileElliptique.PointsPolaireReMoy.CopyTo(_AileElliptique.PointsPolaireReEmp, 0)
+                End If
                 RaiseEvent DessinePolairesElliptique()
                 Application.DoEvents()
                 Exit Sub
@@ -1114,8 +1127,10 @@ Namespace ObjetsAvion
         Application.DoEvents()
         If CalculPolaireTrapeze(_AileTrapeze.ReEnCoursCordeMoyenne, "ReMoy", _AileTrapeze.PointsPolaireReMoy) Then
             If _AileTrapeze.ReEnCoursCordeMoyenne = _AileTrapeze.ReEnCoursCordeEmplanture Then
-                ReDim _AileTrapeze.PointsPolaireReEmp(_AileTrapeze.PointsPolaireReMoy.Length - 1)
-                _AileTrapeze.PointsPolaireReMoy.CopyTo(_AileTrapeze.PointsPolaireReEmp, 0)
+                If Not IsNothing(_AileTrapeze.PointsPolaireReMoy) Then
+                    ReDim _AileTrapeze.PointsPolaireReEmp(_AileTrapeze.PointsPolaireReMoy.Length - 1)
+                    _AileTrapeze.PointsPolaireReMoy.CopyTo(_AileTrapeze.PointsPolaireReEmp, 0)
+                End If
                 RaiseEvent DessinePolairesTrapeze()
                 Application.DoEvents()
             Else
@@ -1124,8 +1139,10 @@ Namespace ObjetsAvion
                 End If
             End If
             If _AileTrapeze.ReEnCoursCordeMoyenne = _AileTrapeze.ReEnCoursCordeSaumon Then
-                ReDim _AileTrapeze.PointsPolaireReSau(_AileTrapeze.PointsPolaireReMoy.Length - 1)
-                _AileTrapeze.PointsPolaireReMoy.CopyTo(_AileTrapeze.PointsPolaireReSau, 0)
+                If Not IsNothing(_AileTrapeze.PointsPolaireReMoy) Then
+                    ReDim _AileTrapeze.PointsPolaireReSau(_AileTrapeze.PointsPolaireReMoy.Length - 1)
+                    _AileTrapeze.PointsPolaireReMoy.CopyTo(_AileTrapeze.PointsPolaireReSau, 0)
+                End If
                 RaiseEvent DessinePolairesTrapeze()
                 Application.DoEvents()
                 Exit Sub
@@ -1704,6 +1721,7 @@ Namespace ObjetsAvion
                 _AileTrapeze.CzAile = DictopRecherche(CzOptimum).czopt
                 _AileTrapeze.Allongement = DictopRecherche(CzOptimum).aopt
                 _AileTrapeze.Finesse = DictopRecherche(CzOptimum).fopt
+                _AileTrapeze.FinesseOpt = DictopRecherche(CzOptimum).fopt
             Else
                 'ici on veut un max possible ce qui est fait par le fait que l'on a déjà parcouru les allongemenst supérieurs
                 CalculAOptCzManuel(AllongementEncours - 8, 20, False)
@@ -1747,6 +1765,7 @@ Namespace ObjetsAvion
                 _AileTrapeze.CzAile = DictopRecherche(CzOptimum).czopt
                 _AileTrapeze.Allongement = DictopRecherche(CzOptimum).aopt
                 _AileTrapeze.Finesse = DictopRecherche(CzOptimum).fopt
+                _AileTrapeze.FinesseOpt = DictopRecherche(CzOptimum).fopt
             Else
                 'ici on veut un max possible ce qui est fait par le fait que l'on a déjà parcouru les allongemenst supérieurs
                 CalculAOptCzManuel(AllongementEncours - 8, 20, False)
@@ -1785,6 +1804,7 @@ Namespace ObjetsAvion
                 _AileTrapeze.CzAile = DictopRecherche(CzOptimum).czopt
                 _AileTrapeze.Allongement = DictopRecherche(CzOptimum).aopt
                 _AileTrapeze.Finesse = DictopRecherche(CzOptimum).fopt
+                _AileTrapeze.FinesseOpt = DictopRecherche(CzOptimum).fopt
             Else
                 'ici on veut un max possible ce qui est fait par le fait que l'on a déjà parcouru les allongemenst supérieurs
                 CalculAOptCzManuel(AllongementEncours - 5, 10, False)
@@ -1823,6 +1843,7 @@ Namespace ObjetsAvion
                 _AileTrapeze.CzAile = DictopRecherche(CzOptimum).czopt
                 _AileTrapeze.Allongement = DictopRecherche(CzOptimum).aopt
                 _AileTrapeze.Finesse = DictopRecherche(CzOptimum).fopt
+                _AileTrapeze.FinesseOpt = DictopRecherche(CzOptimum).fopt
             Else
                 'ici on veut un max possible ce qui est fait par le fait que l'on a déjà parcouru les allongemenst supérieurs
                 CalculAOptCzManuel(AllongementEncours - 5, 10, False)

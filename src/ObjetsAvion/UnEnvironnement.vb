@@ -126,7 +126,7 @@ Public Class UnEnvironnement
         Dim Gasparfait As Double = 0
         ' Humidite is a percentage, so 1 means 1 % of saturation. Pression is in mbar, and ×100
         ' turns it into Pa to match Pression_VapeurSat.
-        Gasparfait = 287.06 / (1 - (Humidite / 100) * (Pression_VapeurSat / (Pression * 100) * Math.Exp(-(Altitude / 10000))) * 0.37731019522776577)
+        Gasparfait = 287.06 / (1 - (Humidite / 100) * (Pression_VapeurSat / (Pression * 100 * Math.Exp(-(Altitude / 10000)))) * 0.37731019522776577)
         ' This goes through the DensiteAir setter, so every Temperature, Pression, Humidite or
         ' Altitude change raises EnvEstModifie twice.
         DensiteAir = Math.Round(((Pression * 100 * Math.Exp(-(Altitude / 10000))) / (Gasparfait * (Temperature - (Altitude * 0.0065) + 273.15))), 3)

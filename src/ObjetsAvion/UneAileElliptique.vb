@@ -229,11 +229,9 @@ Public Class UneAileElliptique
             If CoefRe <> Value Then
                 _CoefRe = Value
                 ReEnCoursCordeMoyenne = CalculReEnCoursCordeMoyenne()
-                ' Raised after the mean-chord Reynolds number is refreshed but before the
-                ' root-chord one, so a handler that reads ReEnCoursCordeEmplanture here still sees
-                ' the previous value.
-                RaiseEvent CoefsAileElliptiqueSontModifies()
                 ReEnCoursCordeEmplanture = CalculReEnCoursCordeEmplanture()
+                ' Raised once both Reynolds numbers are refreshed, so a handler sees them current.
+                RaiseEvent CoefsAileElliptiqueSontModifies()
                 AileElliptiqueModifie()
             End If
         End Set
@@ -383,11 +381,12 @@ Public Class UneAileElliptique
         End Get
         Set(ByVal Value As Single)
             _VitesseEnPalier = Value
+            ' The horizontal speed and sink rate follow every change of speed.
+            VitesseHorizontale = CalculVitesseHorizontale()
             ReEnCoursCordeMoyenne = CalculReEnCoursCordeMoyenne()
-            ' Raised before the root-chord Reynolds number is refreshed, so a handler still sees
-            ' its previous value.
-            RaiseEvent CoefsAileElliptiqueSontModifies()
             ReEnCoursCordeEmplanture = CalculReEnCoursCordeEmplanture()
+            ' Raised after both Reynolds numbers are refreshed, as in CoefRe.
+            RaiseEvent CoefsAileElliptiqueSontModifies()
             AileElliptiqueModifie()
         End Set
     End Property

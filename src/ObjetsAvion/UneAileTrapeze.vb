@@ -218,11 +218,10 @@ Public Class UneAileTrapeze
             If CoefRe <> value Then
                 _CoefRe = value
                 ReEnCoursCordeMoyenne = CalculReEnCoursCordeMoyenne()
-                ' Raised after the mean-chord Reynolds number but before the root and tip ones, so
-                ' handlers see the new mean value with the old root and tip values.
-                RaiseEvent CoefsAileTrapezeSontModifies()
                 ReEnCoursCordeEmplanture = CalculReEnCoursCordeEmplanture()
                 ReEnCoursCordeSaumon = CalculReEnCoursCordeSaumon()
+                ' Raised once the mean, root and tip Reynolds numbers are all refreshed.
+                RaiseEvent CoefsAileTrapezeSontModifies()
                 AileTrapezeModifie()
             End If
         End Set
@@ -341,12 +340,13 @@ Public Class UneAileTrapeze
         End Get
         Set(ByVal value As Single)
             _VitesseEnPalier = value
+            ' The horizontal speed and sink rate follow every change of speed.
+            VitesseHorizontale = CalculVitesseHorizontale()
             ReEnCoursCordeMoyenne = CalculReEnCoursCordeMoyenne()
-            ' Same ordering as in CoefRe: handlers see the root and tip Reynolds numbers not yet
-            ' updated.
-            RaiseEvent CoefsAileTrapezeSontModifies()
             ReEnCoursCordeEmplanture = CalculReEnCoursCordeEmplanture()
             ReEnCoursCordeSaumon = CalculReEnCoursCordeSaumon()
+            ' Same ordering as in CoefRe: handlers see all three Reynolds numbers updated.
+            RaiseEvent CoefsAileTrapezeSontModifies()
             AileTrapezeModifie()
         End Set
     End Property

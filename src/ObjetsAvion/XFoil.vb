@@ -84,7 +84,12 @@ Public Class XFoil
             ' C'est qu'aucun xfoil n'a été lancé
         Else
             ' C'est qu'un process xfoil était lancé
-            Process.GetProcessById(IdProcessXfoil).Kill()
+            ' A process that has already ended on its own has nothing left to kill.
+            Try
+                Process.GetProcessById(IdProcessXfoil).Kill()
+            Catch ex As ArgumentException
+            Catch ex As InvalidOperationException
+            End Try
             ' Reset so a second call does not try to kill the same id again.
             IdProcessXfoil = Nothing
         End If

@@ -674,10 +674,10 @@ Public Class UnGraphique
 
     'Dessine quadrillage horizontal
     'Separe boucles (pos et neg) pour trace origine des X qui change
-    For CoordonneeAxe = CSng(ValeursMinPixel.Y) To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageAxesPixel.Y
-      ' Grid lines start at the minimum pixel limit, not at zero, and a line is skipped only when
-      ' it lands exactly on 0, so the axis is not drawn over. With the defaults, Y runs -40, -31,
-      ' ... 32 and never hits 0, while X runs -90 to 90 and skips 0.
+    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.Y / FrequencesMarquageAxesPixel.Y) * FrequencesMarquageAxesPixel.Y) To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageAxesPixel.Y
+      ' Grid lines start at the first whole step from zero inside the minimum limit, so they meet
+      ' the ticks and labels, and the line at 0 is skipped so the axis is not drawn over. With the
+      ' defaults, Y runs -36, -27, ... 36 and X runs -90 to 90.
       If CoordonneeAxe <> 0 Then
         ContexteGraphique.DrawLine(GrilleStyle, CSng(ValeursMinPixel.X), CoordonneeAxe, CSng(ValeursMaxPixel.X), CoordonneeAxe)
       End If
@@ -685,7 +685,7 @@ Public Class UnGraphique
 
     'Dessine quadrillage vertical
     'Separe boucles pour trace origine des X qui change
-    For CoordonneeAxe = CSng(ValeursMinPixel.X) To CSng(ValeursMaxPixel.X) Step FrequencesMarquageAxesPixel.X
+    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.X / FrequencesMarquageAxesPixel.X) * FrequencesMarquageAxesPixel.X) To CSng(ValeursMaxPixel.X) Step FrequencesMarquageAxesPixel.X
       If CoordonneeAxe <> 0 Then
         ContexteGraphique.DrawLine(GrilleStyle, CoordonneeAxe, CSng(ValeursMinPixel.Y), CoordonneeAxe, CSng(ValeursMaxPixel.Y))
       End If
@@ -712,14 +712,14 @@ Public Class UnGraphique
     ' from the origin. Each tick is 6 px long, 3 px on each side of the axis.
     For CoordonneeAxe = 0 To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageAxesPixel.Y
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, -3, -CoordonneeAxe, 3, -CoordonneeAxe)
+        ContexteGraphique.DrawLine(MrquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
       End If
     Next
 
     'Return Max Y
     For CoordonneeAxe = 0 To CSng(ValeursMinPixel.Y) Step -(FrequencesMarquageAxesPixel.Y)
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, -3, -CoordonneeAxe, 3, -CoordonneeAxe)
+        ContexteGraphique.DrawLine(MrquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
       End If
     Next
     'Return Min Y
@@ -864,6 +864,7 @@ Public Class UnGraphique
       ContexteGraphique.DrawPath(CrayonCourbe, ChemineCourbe)
 
       ChemineCourbe.Reset()
+      ChemineCourbe.Dispose()
       CrayonCourbe.Dispose()
 
     End If
@@ -881,10 +882,9 @@ Public Class UnGraphique
     PointDemandeLarge = ConvertiPoint(PointDemandeLarge)
     PointDemandeGauche = ConvertiPoint(PointDemandeGauche)
 
-    ' Only the corner's Y is negated. The box then extends by Largeur and Hauteur in the positive
-    ' directions of the flipped space. With UnitePx 9, (1, 2, 4, 2) gives a box at (9, -18) sized
-    ' 36 x 18.
-    ContexteGraphique.DrawEllipse(CrayonCourbe, PointDemandeGauche.X, -PointDemandeGauche.Y, PointDemandeLarge.X, PointDemandeLarge.Y)
+    ' HautY is the top of the box, so in the flipped space the box starts Hauteur below it. With
+    ' UnitePx 9, (1, 2, 4, 2) gives a box at (9, 0) sized 36 x 18, from 0 up to 18.
+    ContexteGraphique.DrawEllipse(CrayonCourbe, PointDemandeGauche.X, PointDemandeGauche.Y - PointDemandeLarge.Y, PointDemandeLarge.X, PointDemandeLarge.Y)
 
     CrayonCourbe.Dispose()
 
@@ -898,8 +898,7 @@ Public Class UnGraphique
     Debut = ConvertiPoint(Debut)
     Fin = ConvertiPoint(Fin)
 
-    ' Unlike DessineEllipse, the points are not negated, so positive Y values are drawn above the
-    ' horizontal axis.
+    ' As in DessineEllipse, positive Y values are drawn above the horizontal axis.
     ContexteGraphique.DrawLine(CrayonCourbe, Debut, Fin)
 
     CrayonCourbe.Dispose()
@@ -934,8 +933,8 @@ Public Class UnGraphique
 
       ContexteGraphique.DrawPolygon(CrayonCourbe, OuinOuiNon)
 
-      CrayonCourbe.Dispose()
     End If
+    CrayonCourbe.Dispose()
 
 
   End Sub
@@ -966,27 +965,27 @@ Public Class UnGraphique
 
   Private Sub CalculPositionTitre()
     ' With the defaults, the top-left position is (-90, -50): the left end of the X axis at the
-    ' top edge of the chart. The centre positions are measured from the origin, as (180 - width) /
-    ' 2.
+    ' top edge of the chart. The centre positions start from the left end of the X axis, as -90 +
+    ' (180 - width) / 2.
     p_PositionTitreHautGauche = New PointF((ValeursMinPixel.X), (-ValeursMaxPixel.Y - Marges))
     p_PositionTitreHautDroite = New PointF((ValeursMaxPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width), (-ValeursMaxPixel.Y - Marges))
-    p_PositionTitreHautCentre = New PointF((TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width) / 2, (-ValeursMaxPixel.Y - Marges))
+    p_PositionTitreHautCentre = New PointF(ValeursMinPixel.X + (TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width) / 2, (-ValeursMaxPixel.Y - Marges))
     p_PositionTitreBasGauche = New PointF((ValeursMinPixel.X), (-ValeursMinPixel.Y))
     p_PositionTitreBasDroite = New PointF((ValeursMaxPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width), (-ValeursMinPixel.Y))
-    p_PositionTitreBasCentre = New PointF((TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width) / 2, (-ValeursMinPixel.Y))
+    p_PositionTitreBasCentre = New PointF(ValeursMinPixel.X + (TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Titre, PoliceTexte).Width) / 2, (-ValeursMinPixel.Y))
 
   End Sub
 
   Private Sub CalculPositionLegende()
     p_PositionLegendeHautGauche = New PointF((ValeursMinPixel.X), (-ValeursMaxPixel.Y - Marges))
     p_PositionLegendeHautDroite = New PointF((ValeursMaxPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width), (-ValeursMaxPixel.Y - Marges))
-    p_PositionLegendeHautCentre = New PointF((TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width) / 2, (-ValeursMaxPixel.Y - Marges))
+    p_PositionLegendeHautCentre = New PointF(ValeursMinPixel.X + (TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width) / 2, (-ValeursMaxPixel.Y - Marges))
     ' The bottom positions lift the text by its own height and drop it by one margin. With the
     ' defaults, its bottom edge lands 40 + 10 = 50 px below the origin, on the bottom edge of the
     ' chart.
     p_PositionLegendeBasGauche = New PointF((ValeursMinPixel.X), (-ValeursMinPixel.Y - ContexteGraphique.MeasureString(Legende, PoliceTexte).Height + Marges))
     p_PositionLegendeBasDroite = New PointF((ValeursMaxPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width), (-ValeursMinPixel.Y - ContexteGraphique.MeasureString(Legende, PoliceTexte).Height + Marges))
-    p_PositionLegendeBasCentre = New PointF((TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width) / 2, (-ValeursMinPixel.Y - ContexteGraphique.MeasureString(Legende, PoliceTexte).Height + Marges))
+    p_PositionLegendeBasCentre = New PointF(ValeursMinPixel.X + (TaillesMaxAxesPixel.X - ContexteGraphique.MeasureString(Legende, PoliceTexte).Width) / 2, (-ValeursMinPixel.Y - ContexteGraphique.MeasureString(Legende, PoliceTexte).Height + Marges))
 
   End Sub
 

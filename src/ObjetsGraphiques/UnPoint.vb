@@ -63,6 +63,7 @@ Public Class UnPoint
             Me.Porte_ContexteGraphique.DrawLine(Crayon, Me.Porte_Point.X + 8.0F, Me.Porte_Point.Y + 2.0F, Me.Porte_Point.X + 8.0F, Me.Porte_Point.Y + 8.0F)
 
         End If
+        Crayon.Dispose()
 
     End Sub
 
@@ -77,6 +78,7 @@ Public Class UnPoint
             Me.Porte_ContexteGraphique.DrawLine(Crayon, Me.Porte_Point.X - 4.0F, Me.Porte_Point.Y - 4.0F, Me.Porte_Point.X + 4.0F, Me.Porte_Point.Y + 4.0F) 'Ligne /
             Me.Porte_ContexteGraphique.DrawLine(Crayon, Me.Porte_Point.X + 4.0F, Me.Porte_Point.Y - 4.0F, Me.Porte_Point.X - 4.0F, Me.Porte_Point.Y + 4.0F) 'Ligne \
         End If
+        Crayon.Dispose()
 
     End Sub
 

@@ -55,15 +55,14 @@ Public Class UneCourbe
     ''' </summary>
     Public Sub DessineToi()
 
+        ' A missing array, an empty one or a single point returns here, before anything is drawn.
+        If Me.TableauPoint Is Nothing OrElse Me.TableauPoint.Length <= 1 Then Exit Sub
+
         'On crée un crayon
         Dim Crayon As Pen = New Pen(Me.CouleurCourbe, Me.globale_EpaisseurPen)
 
         'On crée un chemin 2D
         Dim unCheminCourbe As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
-
-
-        ' A missing array or a single point returns here, before anything is drawn.
-        If Me.TableauPoint Is Nothing OrElse Me.TableauPoint.Length = 1 Then Exit Sub
 
         'On ajoute les points du tableau à notre chemin
         unCheminCourbe.AddCurve(Me.TableauPoint)
@@ -73,6 +72,8 @@ Public Class UneCourbe
 
         'On reset notre chemin
         unCheminCourbe.Reset()
+        unCheminCourbe.Dispose()
+        Crayon.Dispose()
 
     End Sub
 
