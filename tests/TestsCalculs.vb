@@ -1,5 +1,5 @@
 ''' <summary>
-''' J7 à J11: les calculs que les boutons de la fenêtre du modèle lancent dans xfoil, sur le profil
+''' Les calculs que les boutons de la fenêtre du modèle lancent dans xfoil, sur le profil
 ''' NACA 2412 et le modèle par défaut.
 ''' </summary>
 Public Class TestsCalculs

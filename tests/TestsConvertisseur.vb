@@ -1,5 +1,5 @@
 ''' <summary>
-''' J15: le convertisseur d'unités, ouvert par son menu; chaque boîte convertit en relâchant une
+''' Le convertisseur d'unités, ouvert par son menu; chaque boîte convertit en relâchant une
 ''' touche.
 ''' </summary>
 Public Class TestsConvertisseur

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J1: la fenêtre principale, et son refus de tourner sans xfoil.
+''' La fenêtre principale, et son refus de tourner sans xfoil.
 ''' </summary>
 Public Class TestsDemarrage
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J2, J12, J13, J14: créer, enregistrer, ouvrir et fermer un modèle par les menus de la fenêtre
+''' Créer, enregistrer, ouvrir et fermer un modèle par les menus de la fenêtre
 ''' principale.
 ''' </summary>
 Public Class TestsModele

@@ -1,5 +1,5 @@
 ''' <summary>
-''' J3: un profil chargé par "Choisir un profil", et les fichiers refusés.
+''' Un profil chargé par "Choisir un profil", et les fichiers refusés.
 ''' </summary>
 Public Class TestsProfil
 

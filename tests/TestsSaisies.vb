@@ -1,5 +1,5 @@
 ''' <summary>
-''' J4, J5, J6: l'environnement, les entrées des ailes et le mode de calcul, saisis dans la fenêtre
+''' L'environnement, les entrées des ailes et le mode de calcul, saisis dans la fenêtre
 ''' du modèle; les valeurs refusées gardent la main dans leur boîte.
 ''' </summary>
 Public Class TestsSaisies
