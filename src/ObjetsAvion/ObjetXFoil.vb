@@ -430,7 +430,7 @@ Namespace ObjetsAvion
         Try
 
             Dim FichiersPurger As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
-            FichiersPurger = My.Computer.FileSystem.GetFiles(".", FileIO.SearchOption.SearchTopLevelOnly, New String() {MasqueFic & "*.tmpcxp"})
+            FichiersPurger = My.Computer.FileSystem.GetFiles(".", FileIO.SearchOption.SearchTopLevelOnly, New String() {MasqueFic & "*" & ExtensionFichiersTempCxp})
             For Each Entree In FichiersPurger
                 My.Computer.FileSystem.DeleteFile(Entree)
             Next
@@ -678,7 +678,6 @@ Namespace ObjetsAvion
 
         'Entrée: Aucun -> on se  basera sur le fichier polaire NomFichierProfil & ReEnCoursCorde& ExtensionFichiersTempCxp
 #End Region
-        Dim RetourFonction As Single = 0
         Dim Cz As Single = 0
         Dim LigneSuivante As Integer = 1
         Dim NumerosColonnes() As String
@@ -723,8 +722,7 @@ Namespace ObjetsAvion
             LigneSuivante += 1
         End While
         MonFichierPolaire.Close()
-        RetourFonction = Cz
-        Return RetourFonction
+        Return Cz
     End Function
 
     ''' <summary>
@@ -952,7 +950,6 @@ Namespace ObjetsAvion
 
         'On cree un tabelau de valeurs propore à cette valeur de Re
 
-        Dim RetourFonction As Boolean
         If NomFichierProfil = "" Then Return False
         Dim DonneesLues(7) As Single
         Dim Alpha As Single = 0
@@ -1020,8 +1017,6 @@ Namespace ObjetsAvion
 #End Region
 
         'On cree un tabelau de valeurs propore à cette valeur de Re
-
-        Dim RetourFonction As Boolean
 
         If NomFichierProfil = "" Then Return False
         Dim DonneesLues(7) As Single
@@ -1230,7 +1225,6 @@ Namespace ObjetsAvion
 
         'On cree un tabelau de valeurs propore à cette valeur de Re
 
-        Dim RetourFonction As Boolean
         If NomFichierProfil = "" Then Return False
         Dim DonneesLues(7) As Single
         Dim ClPointEnCours As Single = 0
@@ -1323,7 +1317,6 @@ Namespace ObjetsAvion
 
         'On cree un tabelau de valeurs propore à cette valeur de Re
 
-        Dim RetourFonction As Boolean
         If NomFichierProfil = "" Then Return False
         Dim DonneesLues(7) As Single
         Dim ClPointEnCours As Single = 0

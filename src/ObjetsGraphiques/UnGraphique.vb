@@ -46,7 +46,7 @@ Public Class UnGraphique
   ''' This initializer reads TailleTexte, and field initializers run in declaration order, so
   ''' p_TailleTexte must stay declared above this line. The size is in pixels, not points.
   ''' </summary>
-  Private p_PoliceTexte As Font = New Font("Courrier", CType(TailleTexte, Int32), GraphicsUnit.Pixel)
+  Private p_PoliceTexte As Font = New Font("Courrier", TailleTexte, GraphicsUnit.Pixel)
   Private p_Marges As Int32 = 10
   Private p_CouleurQuadrillage As Color = Color.FromArgb(64, 64, 64)
   Private p_CouleurAxes As Color = Color.FromArgb(64, 64, 64)
@@ -301,7 +301,7 @@ Public Class UnGraphique
       p_TailleTexte = value
       ' The font is rebuilt at the new pixel size, replacing any font set through PoliceTexte.
       ' Title and legend positions already computed are not remeasured.
-      p_PoliceTexte = New Font("Courrier", CType(TailleTexte, Int32), GraphicsUnit.Pixel)
+      p_PoliceTexte = New Font("Courrier", TailleTexte, GraphicsUnit.Pixel)
     End Set
   End Property
 
@@ -564,15 +564,15 @@ Public Class UnGraphique
     'Méthode qui détermine le nombre de Pixels sur lequel doit tenir
     '                   les axes du graphique
     '*****************************************************************
-    TaillesMaxAxesPixel = New PointF(CSng(LargeurGraphique - (2 * Marges)), CSng(HauteurGraphique - (2 * Marges)))
+    TaillesMaxAxesPixel = New PointF(LargeurGraphique - (2 * Marges), HauteurGraphique - (2 * Marges))
 
     'Calcul du nombre de valeurs (-+)visibles sur x et y
-    NbDeValeurs = New PointF((CSng((Math.Abs(ValeursMax.X) + Math.Abs(ValeursMin.X)) / EchellesAxes.X)), (CSng((Math.Abs(ValeursMax.Y) + Math.Abs(ValeursMin.Y)) / EchellesAxes.Y)))
+    NbDeValeurs = New PointF((Math.Abs(ValeursMax.X) + Math.Abs(ValeursMin.X)) / EchellesAxes.X, (Math.Abs(ValeursMax.Y) + Math.Abs(ValeursMin.Y)) / EchellesAxes.Y)
 
     ' NbDeValeurs adds the absolute limits, so the range is taken to straddle zero: limits 5 and
     ' 10 count as 15 values, not 5. These are Single divisions, so a zero scale or two zero limits
     ' give 0, Infinity or NaN instead of raising an error.
-    NbPixelsParValeurs = New PointF(CSng(TaillesMaxAxesPixel.X / NbDeValeurs.X), CSng(TaillesMaxAxesPixel.Y / NbDeValeurs.Y))
+    NbPixelsParValeurs = New PointF(TaillesMaxAxesPixel.X / NbDeValeurs.X, TaillesMaxAxesPixel.Y / NbDeValeurs.Y)
 
     'Determine l'unité de longeur sur laquel fonctionne les axes
     '(toujours de l'axe des valeurs le plus grand)
@@ -588,12 +588,12 @@ Public Class UnGraphique
     End If
 
     'Calcul la valeur minimum et maximum des deux axes en PIXELS
-    ValeursMinPixel = New PointF(CSng(ValeursMin.X / EchellesAxes.X * NbPixelsParValeurs.X), CSng(ValeursMin.Y / EchellesAxes.Y * NbPixelsParValeurs.Y))
-    ValeursMaxPixel = New PointF(CSng(ValeursMax.X / EchellesAxes.X * NbPixelsParValeurs.X), CSng(ValeursMax.Y / EchellesAxes.Y * NbPixelsParValeurs.Y))
+    ValeursMinPixel = New PointF(ValeursMin.X / EchellesAxes.X * NbPixelsParValeurs.X, ValeursMin.Y / EchellesAxes.Y * NbPixelsParValeurs.Y)
+    ValeursMaxPixel = New PointF(ValeursMax.X / EchellesAxes.X * NbPixelsParValeurs.X, ValeursMax.Y / EchellesAxes.Y * NbPixelsParValeurs.Y)
 
     'Calcul la frequence de marquage et d'etiquettage sur les axes en pixels
-    FrequencesMarquageAxesPixel = New PointF(CSng(FrequencesMarquageAxes.X * UnitePx), CSng(FrequencesMarquageAxes.Y * UnitePx))
-    FrequencesMarquageEtiquettesPixel = New PointF(CSng(FrequencesMarquageEtiquettes.X * UnitePx), CSng(FrequencesMarquageEtiquettes.Y * UnitePx))
+    FrequencesMarquageAxesPixel = New PointF(FrequencesMarquageAxes.X * UnitePx, FrequencesMarquageAxes.Y * UnitePx)
+    FrequencesMarquageEtiquettesPixel = New PointF(FrequencesMarquageEtiquettes.X * UnitePx, FrequencesMarquageEtiquettes.Y * UnitePx)
 
   End Sub
 
@@ -608,7 +608,7 @@ Public Class UnGraphique
     ' the positive Y extent from the top. The defaults give (10 + 90, 10 + 40) = (100, 50), the
     ' centre of a 200 x 100 chart. ResetTransform above clears earlier flips and rotations, so
     ' repeated calls do not accumulate.
-    ContexteGraphique.TranslateTransform(CSng(Marges + Math.Abs(ValeursMinPixel.X)), CSng(Marges + Math.Abs(ValeursMaxPixel.Y)))
+    ContexteGraphique.TranslateTransform(Marges + Math.Abs(ValeursMinPixel.X), Marges + Math.Abs(ValeursMaxPixel.Y))
     ' From here on positive Y points up. Text drawing flips back temporarily so glyphs are not
     ' mirrored.
     ContexteGraphique.ScaleTransform(1, -1)
@@ -637,20 +637,20 @@ Public Class UnGraphique
     [Structure] = ContexteGraphique.MeasureString(NomAxes(0), PoliceTexte)
     ' In the unflipped space Y grows downward, so -Height puts the X name just above the
     ' horizontal axis, right-aligned at its positive end.
-    ContexteGraphique.DrawString(NomAxes(0), PoliceTexte, BrushEtiquettesAxes, CSng(ValeursMaxPixel.X - [Structure].Width), CSng(-[Structure].Height))
+    ContexteGraphique.DrawString(NomAxes(0), PoliceTexte, BrushEtiquettesAxes, ValeursMaxPixel.X - [Structure].Width, -[Structure].Height)
 
     [Structure] = ContexteGraphique.MeasureString(NomAxes(1), PoliceTexte)
     ' With the default ValeursMinPixel.Y of -40, this puts the Y name 40 px above the origin in
     ' unflipped space.
-    ContexteGraphique.DrawString(NomAxes(1), PoliceTexte, BrushEtiquettesAxes, CSng(0), CSng(ValeursMinPixel.Y))
+    ContexteGraphique.DrawString(NomAxes(1), PoliceTexte, BrushEtiquettesAxes, 0, ValeursMinPixel.Y)
 
     ContexteGraphique.ScaleTransform(1, -1)
 
     'Dessine trace d'Axe horizontal
-    ContexteGraphique.DrawLine(AxeStyle, CSng(ValeursMinPixel.X), 0, CSng(ValeursMaxPixel.X), 0)
+    ContexteGraphique.DrawLine(AxeStyle, ValeursMinPixel.X, 0, ValeursMaxPixel.X, 0)
 
     'Dessine trace d'Axe vertical
-    ContexteGraphique.DrawLine(AxeStyle, 0, CSng(ValeursMinPixel.Y), 0, CSng(ValeursMaxPixel.Y))
+    ContexteGraphique.DrawLine(AxeStyle, 0, ValeursMinPixel.Y, 0, ValeursMaxPixel.Y)
 
     AxeStyle.Dispose()
 
@@ -674,20 +674,20 @@ Public Class UnGraphique
 
     'Dessine quadrillage horizontal
     'Separe boucles (pos et neg) pour trace origine des X qui change
-    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.Y / FrequencesMarquageAxesPixel.Y) * FrequencesMarquageAxesPixel.Y) To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageAxesPixel.Y
+    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.Y / FrequencesMarquageAxesPixel.Y) * FrequencesMarquageAxesPixel.Y) To ValeursMaxPixel.Y Step FrequencesMarquageAxesPixel.Y
       ' Grid lines start at the first whole step from zero inside the minimum limit, so they meet
       ' the ticks and labels, and the line at 0 is skipped so the axis is not drawn over. With the
       ' defaults, Y runs -36, -27, ... 36 and X runs -90 to 90.
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(GrilleStyle, CSng(ValeursMinPixel.X), CoordonneeAxe, CSng(ValeursMaxPixel.X), CoordonneeAxe)
+        ContexteGraphique.DrawLine(GrilleStyle, ValeursMinPixel.X, CoordonneeAxe, ValeursMaxPixel.X, CoordonneeAxe)
       End If
     Next
 
     'Dessine quadrillage vertical
     'Separe boucles pour trace origine des X qui change
-    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.X / FrequencesMarquageAxesPixel.X) * FrequencesMarquageAxesPixel.X) To CSng(ValeursMaxPixel.X) Step FrequencesMarquageAxesPixel.X
+    For CoordonneeAxe = CSng(Math.Ceiling(ValeursMinPixel.X / FrequencesMarquageAxesPixel.X) * FrequencesMarquageAxesPixel.X) To ValeursMaxPixel.X Step FrequencesMarquageAxesPixel.X
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(GrilleStyle, CoordonneeAxe, CSng(ValeursMinPixel.Y), CoordonneeAxe, CSng(ValeursMaxPixel.Y))
+        ContexteGraphique.DrawLine(GrilleStyle, CoordonneeAxe, ValeursMinPixel.Y, CoordonneeAxe, ValeursMaxPixel.Y)
       End If
     Next
 
@@ -704,40 +704,40 @@ Public Class UnGraphique
     '********************************************************
     Dim CoordonneeAxe As Single = 0
 
-    Dim MrquageStyle As New Pen(CouleurAxes, EpaisseurStyletAxes)
+    Dim MarquageStyle As New Pen(CouleurAxes, EpaisseurStyletAxes)
     ' Ticks are always solid, whatever TypeStylet is, and no DashPattern is set.
-    MrquageStyle.DashStyle = DashStyle.Solid
+    MarquageStyle.DashStyle = DashStyle.Solid
 
     ' Ticks step outward from 0 in both directions, so they sit at whole multiples of the step
     ' from the origin. Each tick is 6 px long, 3 px on each side of the axis.
-    For CoordonneeAxe = 0 To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageAxesPixel.Y
+    For CoordonneeAxe = 0 To ValeursMaxPixel.Y Step FrequencesMarquageAxesPixel.Y
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
+        ContexteGraphique.DrawLine(MarquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
       End If
     Next
 
     'Return Max Y
-    For CoordonneeAxe = 0 To CSng(ValeursMinPixel.Y) Step -(FrequencesMarquageAxesPixel.Y)
+    For CoordonneeAxe = 0 To ValeursMinPixel.Y Step -(FrequencesMarquageAxesPixel.Y)
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
+        ContexteGraphique.DrawLine(MarquageStyle, -3, CoordonneeAxe, 3, CoordonneeAxe)
       End If
     Next
     'Return Min Y
 
-    For CoordonneeAxe = 0 To CSng(ValeursMaxPixel.X) Step FrequencesMarquageAxesPixel.X
+    For CoordonneeAxe = 0 To ValeursMaxPixel.X Step FrequencesMarquageAxesPixel.X
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, CoordonneeAxe, -3, CoordonneeAxe, 3)
+        ContexteGraphique.DrawLine(MarquageStyle, CoordonneeAxe, -3, CoordonneeAxe, 3)
       End If
     Next
     'Return Max X
 
-    For CoordonneeAxe = 0 To CSng(ValeursMinPixel.X) Step -(FrequencesMarquageAxesPixel.X)
+    For CoordonneeAxe = 0 To ValeursMinPixel.X Step -(FrequencesMarquageAxesPixel.X)
       If CoordonneeAxe <> 0 Then
-        ContexteGraphique.DrawLine(MrquageStyle, CoordonneeAxe, -3, CoordonneeAxe, 3)
+        ContexteGraphique.DrawLine(MarquageStyle, CoordonneeAxe, -3, CoordonneeAxe, 3)
       End If
     Next
 
-    MrquageStyle.Dispose()
+    MarquageStyle.Dispose()
 
   End Sub
 
@@ -755,40 +755,40 @@ Public Class UnGraphique
     ContexteGraphique.ScaleTransform(1, -1)
 
     'Return Y
-    For CoordonneeAxe = 0 To CSng(ValeursMaxPixel.Y) Step FrequencesMarquageEtiquettesPixel.Y
+    For CoordonneeAxe = 0 To ValeursMaxPixel.Y Step FrequencesMarquageEtiquettesPixel.Y
       If CoordonneeAxe <> 0 Then
         ' A pixel coordinate is turned back into a value: 18 / (9 / 1) = 2, shown as "2.0" with
         ' the default format. Format follows the current culture, so the decimal separator may be
         ' a comma.
-        Valeur = CStr(Format(CoordonneeAxe / (UnitePx / EchellesAxes.Y), FormatEtiquettesAxes(1)))
+        Valeur = Format(CoordonneeAxe / (UnitePx / EchellesAxes.Y), FormatEtiquettesAxes(1))
         ' Right-aligned 3 px left of the vertical axis and centred on the mark. Y is negated
         ' because the space is unflipped here.
-        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CSng(-(ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width) - 3), CSng(-(CoordonneeAxe + (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Height / 2))))
+        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, -(ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width) - 3, -(CoordonneeAxe + (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Height / 2)))
       End If
     Next
 
     'Return Min Y
-    For CoordonneeAxe = 0 To CSng(ValeursMinPixel.Y) Step -(FrequencesMarquageEtiquettesPixel.Y)
+    For CoordonneeAxe = 0 To ValeursMinPixel.Y Step -(FrequencesMarquageEtiquettesPixel.Y)
       If CoordonneeAxe <> 0 Then
-        Valeur = CStr(Format(CoordonneeAxe / (UnitePx / EchellesAxes.Y), FormatEtiquettesAxes(1)))
-        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CSng(-(ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width) - 3), CSng(-(CoordonneeAxe + (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Height / 2))))
+        Valeur = Format(CoordonneeAxe / (UnitePx / EchellesAxes.Y), FormatEtiquettesAxes(1))
+        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, -(ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width) - 3, -(CoordonneeAxe + (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Height / 2)))
       End If
     Next
 
     'Return Max X
-    For CoordonneeAxe = 0 To CSng(ValeursMaxPixel.X) Step FrequencesMarquageEtiquettesPixel.X
+    For CoordonneeAxe = 0 To ValeursMaxPixel.X Step FrequencesMarquageEtiquettesPixel.X
       If CoordonneeAxe <> 0 Then
-        Valeur = CStr(Format(CoordonneeAxe / (UnitePx / EchellesAxes.X), FormatEtiquettesAxes(0)))
+        Valeur = Format(CoordonneeAxe / (UnitePx / EchellesAxes.X), FormatEtiquettesAxes(0))
         ' Centred under the mark, 2 px below the horizontal axis.
-        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CSng(CoordonneeAxe - (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width / 2)), CSng(2))
+        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CoordonneeAxe - (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width / 2), 2)
       End If
     Next
 
     'Return Min X
-    For CoordonneeAxe = 0 To CSng(ValeursMinPixel.X) Step -(FrequencesMarquageEtiquettesPixel.X)
+    For CoordonneeAxe = 0 To ValeursMinPixel.X Step -(FrequencesMarquageEtiquettesPixel.X)
       If CoordonneeAxe <> 0 Then
-        Valeur = CStr(Format(CoordonneeAxe / (UnitePx / EchellesAxes.X), FormatEtiquettesAxes(0)))
-        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CSng(CoordonneeAxe - (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width / 2)), CSng(2))
+        Valeur = Format(CoordonneeAxe / (UnitePx / EchellesAxes.X), FormatEtiquettesAxes(0))
+        ContexteGraphique.DrawString(Valeur, PoliceTexte, BrushEtiquettesAxes, CoordonneeAxe - (ContexteGraphique.MeasureString(Valeur, PoliceTexte).Width / 2), 2)
       End If
     Next
 
@@ -831,8 +831,8 @@ Public Class UnGraphique
   ''' </summary>
   Private Function ConvertiPoint(ByVal PointRecu As PointF) As PointF
     Dim PointConverti As PointF
-    PointConverti.X = CSng(PointRecu.X / EchellesAxes.X)
-    PointConverti.Y = CSng(PointRecu.Y / EchellesAxes.Y)
+    PointConverti.X = PointRecu.X / EchellesAxes.X
+    PointConverti.Y = PointRecu.Y / EchellesAxes.Y
     PointConverti.X *= UnitePx
     PointConverti.Y *= UnitePx
 
